@@ -16,18 +16,18 @@ Public MustInherit Class ConjuntoTriangular
     ''' </summary>
     ''' <returns>Devuelve el grado de pertenencia del elemento al subconjunto, 
     ''' es un numero entre 0 y 1.</returns>
-    Public Function pertenencias(ByVal numero As Double) As Double
+    Public Overrides Function pertenencia(ByVal numero As Double) As Double
         ' Rising edge from minimo to modal, falling edge to maximo, 1 at the peak and 0 outside.
         ' With 0, 5, 10 both 2.5 and 7.5 give 0.5. When modal equals minimo or maximo that edge's
         ' range is empty, so no division by zero occurs.
         If numero >= minimo And numero < modal Then
-            pertenencias = (numero - minimo) / (modal - minimo)
+            pertenencia = (numero - minimo) / (modal - minimo)
         ElseIf (numero > modal And numero <= maximo) Then
-            pertenencias = (maximo - numero) / (maximo - modal)
+            pertenencia = (maximo - numero) / (maximo - modal)
         ElseIf numero = modal Then
-            pertenencias = 1
+            pertenencia = 1
         Else
-            pertenencias = 0
+            pertenencia = 0
         End If
 
     End Function 'definita la pertenencia

@@ -56,6 +56,7 @@ Partial Class concrecion
         Me.AxMSHFlexGrid1.Location = New System.Drawing.Point(10, 25)
         Me.AxMSHFlexGrid1.Name = "AxMSHFlexGrid1"
         Me.AxMSHFlexGrid1.OcxState = CType(resources.GetObject("AxMSHFlexGrid1.OcxState"), System.Windows.Forms.AxHost.State)
+        Me.AxMSHFlexGrid1.Cols(0) = 4
         Me.AxMSHFlexGrid1.Size = New System.Drawing.Size(300, 100)
         Me.AxMSHFlexGrid1.TabIndex = 0
         '
@@ -63,7 +64,7 @@ Partial Class concrecion
         '
         Me.Button1.Location = New System.Drawing.Point(320, 55)
         Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(80, 20)
+        Me.Button1.Size = New System.Drawing.Size(80, 25)
         Me.Button1.TabIndex = 1
         Me.Button1.Text = "Calcular"
         '

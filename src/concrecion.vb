@@ -1,4 +1,8 @@
 Public Class concrecion
+    ' Key codes that VB6 named and VB.NET does not.
+    Private Const vbKeyBack As Integer = Keys.Back
+    Private Const vbKeyUp As Integer = Keys.Up
+    Private Const vbKeyDown As Integer = Keys.Down
 
     Private Sub AxMSHFlexGrid1_KeyPressEvent(ByVal sender As Object, ByVal e As AxMSHierarchicalFlexGridLib.DMSHFlexGridEvents_KeyPressEvent) Handles AxMSHFlexGrid1.KeyPressEvent
         ' Only printable ASCII keys are appended to the current cell.
