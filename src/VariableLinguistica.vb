@@ -41,10 +41,11 @@ Public Class VariableLinguistica
         'Inicializando los conjuntos triangulares
         conjuntos = New ArrayList(2)
         ' Two sets are added before establecerRangos so that its divisor Count - 1 is at least 1.
-        Dim cnj As ConjuntoTriangular
+        Dim cnj As ConjuntoTriangular = New conjent
         cnj.d(rangominimo, rangomaximo)
         conjuntos.Add(cnj)
 
+        cnj = New conjent
         cnj.d(rangominimo, rangomaximo)
         conjuntos.Add(cnj)
 
@@ -77,7 +78,7 @@ Public Class VariableLinguistica
     End Function
 
     Public Function getConjunto(ByVal posicion As Integer) As ConjuntoTriangular
-
+        Return conjuntos(posicion)
     End Function
 
     ''' <summary>
@@ -156,15 +157,22 @@ Public Class VariableLinguistica
 
         xmaximo = xminimo + subrangototal
 
-        Cnj.setMinimo(xminimo)
-        Cnj.setModal(xmodal)
-        Cnj.setMaximo(xmaximo)
+        ' Each next set runs from the previous peak to the next one; the last ends at the range
+        ' maximum, so 0 to 10 with 3 sets gives 0, 0, 5 / 0, 5, 10 / 5, 10, 10.
+        For i = 0 To conjuntos.Count - 1
+            Cnj = conjuntos(i)
+            Cnj.setMinimo(xminimo)
+            Cnj.setModal(xmodal)
+            Cnj.setMaximo(xmaximo)
+            xminimo = xmodal
+            xmodal = xmaximo
+            xmaximo = Math.Min(xmaximo + subrangototal, rangomaximo)
+        Next
 
     End Function
 
     Public Function getNumeroConjuntos() As Integer
-
-
+        Return conjuntos.Count
     End Function
 
 End Class
