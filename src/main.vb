@@ -476,8 +476,8 @@ Module main
     Public Function act_rules(ByVal g() As String, ByRef actrule() As String, ByRef names_conc() As String) As Boolean
         Dim existe As Int16 = 0
         For i As Int16 = 0 To CType(rules.Length - 1, Int16)
+            existe = 0
             If rules(i).estado = 1 Then
-                existe = 0
                 For j As Int16 = 0 To CType(g.Length - 1, Int16)
                     If StrComp(g(j), rules(i).antecedentes(j)) = 0 Then
                         existe = CType(existe + 1, Int16)
@@ -485,7 +485,7 @@ Module main
                 Next
             End If
             ' A rule fires only when exactly two positions of g equal its antecedents at the same
-            ' position. existe is reset only for active rules.
+            ' position. existe is reset for every rule, so a disabled rule never fires.
             If existe = 2 Then
                 act_rules = True
                 ' u is a module-level counter and is never reset here. The caller sets it before a

@@ -1,7 +1,7 @@
 Imports AxMSHierarchicalFlexGridLib
 
 ''' <summary>
-''' The concretion of typed inputs and its range check.
+''' The concretion of typed inputs, its range check, and the rules that fire.
 ''' </summary>
 Public Class ConcrecionTests
 
@@ -46,6 +46,17 @@ Public Class ConcrecionTests
         forma.Show()
         Assert.Equal({"No existen variables y/o conjuntos configurados"}, Responder(Sub() forma.Button1.PerformClick()))
         Assert.True(forma.IsDisposed)
+    End Sub
+
+    <Fact> Sub Una_regla_deshabilitada_no_se_activa()
+        Clima()
+        cestado(4)
+        Dim reglas() As String = Nothing
+        Dim consecuentes() As String = Nothing
+        u = 0
+        act_rules({"templado", "seco"}, reglas, consecuentes)
+        Assert.Equal({"mucho"}, consecuentes)
+        Assert.Equal({"IF  templado  AND  seco  THEN  mucho"}, reglas)
     End Sub
 
 End Class
