@@ -31,6 +31,7 @@ Partial Class Variables
     Friend WithEvents GuardarVariable As System.Windows.Forms.Button
     Friend WithEvents GuardarConjunto As System.Windows.Forms.Button
     Friend WithEvents Ver As System.Windows.Forms.Button
+    Friend WithEvents Listo As System.Windows.Forms.Button
     Friend WithEvents ListaEntrada As System.Windows.Forms.ListBox
     Friend WithEvents ListaSalida As System.Windows.Forms.ListBox
 
@@ -65,6 +66,7 @@ Partial Class Variables
         Me.GuardarVariable = New System.Windows.Forms.Button
         Me.GuardarConjunto = New System.Windows.Forms.Button
         Me.Ver = New System.Windows.Forms.Button
+        Me.Listo = New System.Windows.Forms.Button
         Me.ListaEntrada = New System.Windows.Forms.ListBox
         Me.ListaSalida = New System.Windows.Forms.ListBox
         Me.SuspendLayout()
@@ -237,6 +239,13 @@ Partial Class Variables
         Me.Ver.Size = New System.Drawing.Size(110, 25)
         Me.Ver.Text = "Ver"
         '
+        'Listo
+        '
+        Me.Listo.Location = New System.Drawing.Point(525, 350)
+        Me.Listo.Name = "Listo"
+        Me.Listo.Size = New System.Drawing.Size(95, 25)
+        Me.Listo.Text = "Listo"
+        '
         'Label13
         '
         Me.Label13.Location = New System.Drawing.Point(420, 15)
@@ -263,7 +272,8 @@ Partial Class Variables
         '
         'Variables
         '
-        Me.ClientSize = New System.Drawing.Size(640, 350)
+        Me.CancelButton = Me.Listo
+        Me.ClientSize = New System.Drawing.Size(640, 390)
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.Tipo)
         Me.Controls.Add(Me.Label2)
@@ -291,6 +301,7 @@ Partial Class Variables
         Me.Controls.Add(Me.GuardarVariable)
         Me.Controls.Add(Me.GuardarConjunto)
         Me.Controls.Add(Me.Ver)
+        Me.Controls.Add(Me.Listo)
         Me.Controls.Add(Me.Label13)
         Me.Controls.Add(Me.Label14)
         Me.Controls.Add(Me.ListaEntrada)

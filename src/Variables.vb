@@ -34,4 +34,8 @@ Public Class Variables
         Next
     End Sub
 
+    Private Sub Listo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Listo.Click
+        Me.Close()
+    End Sub
+
 End Class
