@@ -7,10 +7,8 @@ Imports System.Windows.Forms
 
 Public Class DMSHFlexGridEvents_KeyUpEvent
     Public keyCode As Short
-    Public shift As Short
-    Public Sub New(ByVal keyCode As Short, ByVal shift As Short)
+    Public Sub New(ByVal keyCode As Short)
         Me.keyCode = keyCode
-        Me.shift = shift
     End Sub
 End Class
 
@@ -32,8 +30,6 @@ Public Class AxMSHFlexGrid
         ColumnHeadersVisible = False
         RowHeadersVisible = False
         AllowUserToAddRows = False
-        AllowUserToDeleteRows = False
-        AllowUserToResizeRows = False
         Me.ReadOnly = True
         MultiSelect = False
         SelectionMode = DataGridViewSelectionMode.CellSelect
@@ -149,7 +145,7 @@ Public Class AxMSHFlexGrid
 
     Protected Overrides Sub OnKeyUp(ByVal e As KeyEventArgs)
         MyBase.OnKeyUp(e)
-        RaiseEvent KeyUpEvent(Me, New DMSHFlexGridEvents_KeyUpEvent(CShort(e.KeyCode), CShort(CInt(e.Modifiers) >> 16)))
+        RaiseEvent KeyUpEvent(Me, New DMSHFlexGridEvents_KeyUpEvent(CShort(e.KeyCode)))
     End Sub
 
     Protected Overrides Sub OnKeyPress(ByVal e As KeyPressEventArgs)

@@ -45,9 +45,9 @@ Public Class ReglasTests
         Assert.Single(Responder(Sub() Disparar(forma, "AxMSHFlexGrid1_DblClick", EventArgs.Empty)))
         Assert.Equal("", rejilla.TextMatrix(1, 2))
         Colocar(forma, forma.TreeView1.Nodes(0).Nodes(0))
-        Disparar(forma, "AxMSHFlexGrid1_KeyUpEvent", New DMSHFlexGridEvents_KeyUpEvent(8, 0))
+        Disparar(forma, "AxMSHFlexGrid1_KeyUpEvent", New DMSHFlexGridEvents_KeyUpEvent(8))
         Assert.Equal("fri", rejilla.TextMatrix(1, 2))
-        Disparar(forma, "AxMSHFlexGrid1_KeyUpEvent", New DMSHFlexGridEvents_KeyUpEvent(127, 0))
+        Disparar(forma, "AxMSHFlexGrid1_KeyUpEvent", New DMSHFlexGridEvents_KeyUpEvent(127))
         Assert.Equal("", rejilla.TextMatrix(1, 2))
         forma.Close()
     End Sub
