@@ -56,9 +56,6 @@ Public Class AxMSHFlexGrid
         End Get
         Set(ByVal value As Integer)
             ColumnCount = value
-            For Each columna As DataGridViewColumn In Columns
-                columna.SortMode = DataGridViewColumnSortMode.NotSortable
-            Next
             Fijos()
         End Set
     End Property
