@@ -151,7 +151,7 @@ Public Class Reglas
     Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, _
       ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) _
       Handles LinkLabel1.LinkClicked
-        ' Any exception ends the save without a message, and the rows after it are not saved.
+        ' Any exception ends the save with a message, and the rows after it are not saved.
         Try
             Dim antecedentes() As String
             Dim consecuentes() As String
@@ -190,7 +190,7 @@ Public Class Reglas
                 consecuentes = Nothing
             Next fil
         Catch ex As Exception
-
+            MsgBox("No se pudo guardar la base de reglas")
         End Try
 
     End Sub
@@ -224,6 +224,7 @@ Public Class Reglas
         End If
 nada:
         AxMSHFlexGrid1.CellBackColor = Color.White
+        borrar.Dispose()
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
@@ -231,12 +232,12 @@ nada:
     End Sub
 
     ''' <summary>
-    ''' Key code 127 clears the current cell and code 8 removes its last character; other keys are
-    ''' ignored.
+    ''' Key code 127 or Delete clears the current cell and code 8 removes its last character; other
+    ''' keys are ignored.
     ''' </summary>
     Private Sub AxMSHFlexGrid1_KeyUpEvent(ByVal sender As Object, ByVal e As AxMSHierarchicalFlexGridLib.DMSHFlexGridEvents_KeyUpEvent) Handles AxMSHFlexGrid1.KeyUpEvent
         Select Case e.keyCode
-            Case 127
+            Case 127, Keys.Delete
                 AxMSHFlexGrid1.Text = ""
             Case 8
                 If Len(AxMSHFlexGrid1.Text) > 0 Then

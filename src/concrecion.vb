@@ -13,7 +13,7 @@ Public Class concrecion
 
     Private Sub AxMSHFlexGrid1_KeyUpEvent(ByVal sender As Object, ByVal e As AxMSHierarchicalFlexGridLib.DMSHFlexGridEvents_KeyUpEvent) Handles AxMSHFlexGrid1.KeyUpEvent
         Select Case e.keyCode
-            Case 127
+            Case 127, Keys.Delete
                 AxMSHFlexGrid1.Text = ""
             Case vbKeyBack
                 ' A backspace in an empty cell leaves it unchanged.
@@ -108,13 +108,17 @@ Public Class concrecion
                             ListBox2.Items.Add("[(" & sa1 & ")(" & sa2 & ")]-[(" & vals(x) & ")(" & vals(x + 1) & ")]")
                             Call act_rules(activadas, a, activadas01)
                             'Encuentra el mínimo
-                            ReDim Preserve r(ii)
+                            ' act_rules adds to a one entry for each rule the pair fires, none or
+                            ' several. Each gets the pair's minimum, so r(n) stays that of a(n).
+                            ReDim Preserve r(u - 1)
                             ReDim Preserve val01(vals.Length - 1)
                             ' bmin sorts the array it receives in place. Sorting a copy keeps vals
                             ' in the same index order as activadas.
                             Array.Copy(vals, val01, vals.Length)
-                            r(ii) = bmin(val01)
-                            ii = ii + 1
+                            Do While ii < u
+                                r(ii) = bmin(val01)
+                                ii = ii + 1
+                            Loop
                         End If
                     Next
                     x = 0
@@ -134,12 +138,12 @@ Public Class concrecion
             Call generar_salida(a.Length - 1)
 
             'para todas las variables = A.Length-1 | para todos los conjuntos de todas las variables presentes en las reglas = activadas01.Length-1
-            ReDim Preserve finalpert(activadas01.Length - 1, rankmax)
+            ReDim Preserve finalpert(activadas01.Length - 1, universo)
             'Encuentra el minimo de r y la pertenencia de un conjunto en el rango definido de X
             For i = 0 To activadas01.Length - 1
                 For k = 0 To s_npert.Length - 1
                     If StrComp(activadas01(i), s_npert(k)) = 0 Then
-                        For j = 0 To rankmax
+                        For j = 0 To universo
                             ' Each output set is clipped at its rule's strength, r(i).
                             m = cmin(s_pert(k, j), r(i))
                             finalpert(i, j) = m
@@ -173,10 +177,11 @@ Public Class concrecion
                 PC = PC + salida(x)
             Next
 
-            ' Crisp output as a centroid over grid indexes: sum(salida(x)*x) / sum(salida(x)). For
-            ' example, salida = {0, 0.5, 1} gives (0*0 + 0.5*1 + 1*2) / 1.5 ≈ 1.67. When every
+            ' Crisp output as a centroid over grid indexes: sum(salida(x)*x) / sum(salida(x)), plus
+            ' rankmin, since index x stands for the value x + rankmin. For example, salida =
+            ' {0, 0.5, 1} gives (0*0 + 0.5*1 + 1*2) / 1.5 ≈ 1.67 when rankmin is 0. When every
             ' salida value is 0, Double 0/0 gives NaN and raises no exception.
-            rnum = PC1 / PC
+            rnum = PC1 / PC + rankmin
 
             Label4.Text = rnum
         Catch ex As Exception

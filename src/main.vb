@@ -327,7 +327,7 @@ Module main
             voutput(i, 4) = file.ReadLine
             nombsal(i) = file.ReadLine
         Next
-        ReDim Preserve obj(input, 9)
+        ReDim obj(input, 9)
         For i As Int32 = 1 To input
             For j = 1 To CType(vinput(i, 4), Int32)
                 obj(i, j) = New conjent
@@ -337,7 +337,7 @@ Module main
                 obj(i, j).c = file.ReadLine
             Next
         Next
-        ReDim Preserve obj2(output, 9)
+        ReDim obj2(output, 9)
         For i As Int32 = 1 To output
             For j = 1 To CType(voutput(i, 4), Int32)
                 obj2(i, j) = New conjsal
@@ -519,15 +519,15 @@ Module main
         Dim ind As Int32 = CType(a, Int32)
         Dim fin As Int32 = CType(c, Int32)
         Dim i As Int32
-        ' Samples only whole values from a to c, stepping by the output variable's third column.
-        ' The sample value itself is used as the column index of s_pert.
-        For i = ind To fin Step CType(voutput(1, 3), Int32)
+        ' Samples only whole values from a to c, stepping by the output variable's third column
+        ' rounded to a whole step of at least 1. Column i - rankmin of s_pert holds the value i.
+        For i = ind To fin Step Math.Max(CType(voutput(1, 3), Int32), 1)
             ' Same rule as in busca_per: at rankmax the last output set is forced to 1, because
             ' calc_pert returns 0 at c.
             If i = c And c = rankmax And t = voutput(1, 4) - 1 Then
-                s_pert(t, i) = 1
+                s_pert(t, i - rankmin) = 1
             Else
-                s_pert(t, i) = calc_pert(i, a, b, c)
+                s_pert(t, i - rankmin) = calc_pert(i, a, b, c)
             End If
         Next
     End Function

@@ -28,6 +28,13 @@ Public Class ConcrecionTests
                      forma.ListBox1.Items.Cast(Of String)())
         Assert.Equal("[(frio)(normal)]-[(0.5)(0.5)]", forma.ListBox2.Items(0))
         Assert.Equal(190 / 41, Val(forma.Label4.Text), 10)
+        ' The same output variable moved to 10 to 20, entered with a step under 1.
+        Responder(Sub() varia(2, 1, "riego", 10, 20, 0.5, 3))
+        For k As Int16 = 1 To 3
+            conjt(1, 1, k, obj2(1, k).nombre, obj2(1, k).a + 10, obj2(1, k).b + 10, obj2(1, k).c + 10)
+        Next
+        Assert.Empty(Responder(Sub() forma.Button1.PerformClick()))
+        Assert.Equal(190 / 41 + 10, Val(forma.Label4.Text), 10)
         forma.Close()
     End Sub
 
@@ -57,6 +64,13 @@ Public Class ConcrecionTests
         act_rules({"templado", "seco"}, reglas, consecuentes)
         Assert.Equal({"mucho"}, consecuentes)
         Assert.Equal({"IF  templado  AND  seco  THEN  mucho"}, reglas)
+        ' Each fired rule keeps its own minimum when a pair before it fires none.
+        Dim forma As concrecion = Calcular("2", "7")
+        cestado(1)
+        forma.Button1.PerformClick()
+        Assert.Equal({"IF  frio  AND  humedo  THEN  poco [Minimo = 0.4]", "IF  templado  AND  normal  THEN  medio [Minimo = 0.4]",
+                      "IF  templado  AND  humedo  THEN  poco [Minimo = 0.4]"}, forma.ListBox1.Items.Cast(Of String)())
+        forma.Close()
     End Sub
 
 End Class

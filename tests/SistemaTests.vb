@@ -58,7 +58,8 @@ Public Class SistemaTests
 
     ''' <summary>
     ''' Archivo, Guardar and Abrir hand the chosen path to these two (Mono's file dialog is not
-    ''' driven from a test); a disabled rule keeps its state.
+    ''' driven from a test); a disabled rule keeps its state, and the file opens over a system
+    ''' of another size.
     ''' </summary>
     <Fact> Sub Guardar_y_abrir_devuelven_el_mismo_sistema()
         Dim original As String = IO.File.ReadAllText(Clima())
@@ -67,6 +68,7 @@ Public Class SistemaTests
         guardar_sistema(ruta)
         Dim ventana As New principal
         Responder(Sub() ventana.NuevoMenu.PerformClick(), "otro", "1", "1")
+        conjt(0, 1, 1, "bajo", 0, 0, 10)
         abrir_sistema(ruta)
         Assert.Equal("clima", namec)
         Assert.Equal(0, rules(3).estado)
