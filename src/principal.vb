@@ -40,18 +40,21 @@ Public Class principal
     End Sub
 
     Private Sub VariablesMenu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VariablesMenu.Click
-        Dim forma As New Variables
-        forma.ShowDialog()
+        Using forma As New Variables
+            forma.ShowDialog()
+        End Using
     End Sub
 
     Private Sub ReglasMenu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReglasMenu.Click
-        Dim forma As New Reglas
-        forma.ShowDialog()
+        Using forma As New Reglas
+            forma.ShowDialog()
+        End Using
     End Sub
 
     Private Sub ConcrecionMenu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ConcrecionMenu.Click
-        Dim forma As New concrecion
-        forma.ShowDialog()
+        Using forma As New concrecion
+            forma.ShowDialog()
+        End Using
     End Sub
 
     Private Sub VerReglasMenu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VerReglasMenu.Click
