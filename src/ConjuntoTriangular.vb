@@ -33,15 +33,15 @@ Public MustInherit Class ConjuntoTriangular
     End Function 'definita la pertenencia
 
     ''' <summary>
-    ''' Symmetric triangle: the peak is the midpoint, so d(0, 10) puts modal at 5.
+    ''' Symmetric triangle: the peak is the midpoint, so definir(0, 10) puts modal at 5.
     ''' </summary>
-    Public Function d(ByVal minimo As Double, ByVal maximo As Double)
+    Public Function definir(ByVal minimo As Double, ByVal maximo As Double)
         Me.minimo = minimo
         Me.maximo = maximo
         Me.modal = ((maximo - minimo) / 2) + minimo
     End Function
 
-    Public Function d(ByVal minimo As Double, ByVal modal As Double, ByVal maximo As Double)
+    Public Function definir(ByVal minimo As Double, ByVal modal As Double, ByVal maximo As Double)
         Me.minimo = minimo
         Me.maximo = maximo
         Me.modal = modal

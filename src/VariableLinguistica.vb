@@ -30,7 +30,7 @@ Public Class VariableLinguistica
     ''' <summary>
     ''' Inicia la variable linguistica.
     ''' </summary>
-    Public Function h(ByVal nombre As String, _
+    Public Function iniciar(ByVal nombre As String, _
                              ByVal rminimo As Double, _
                              ByVal rmaximo As Double)
 
@@ -42,11 +42,11 @@ Public Class VariableLinguistica
         conjuntos = New ArrayList(2)
         ' Two sets are added before establecerRangos so that its divisor Count - 1 is at least 1.
         Dim cnj As ConjuntoTriangular = New conjent
-        cnj.d(rangominimo, rangomaximo)
+        cnj.definir(rangominimo, rangomaximo)
         conjuntos.Add(cnj)
 
         cnj = New conjent
-        cnj.d(rangominimo, rangomaximo)
+        cnj.definir(rangominimo, rangomaximo)
         conjuntos.Add(cnj)
 
         establecerRangos()

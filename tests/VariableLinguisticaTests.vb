@@ -2,7 +2,7 @@ Public Class VariableLinguisticaTests
 
     <Fact> Sub La_variable_reparte_sus_conjuntos_triangulares()
         Dim variable As New VariableLinguistica
-        variable.h("temperatura", 0, 10)
+        variable.iniciar("temperatura", 0, 10)
         variable.adicionarConjunto(New conjent)
         Assert.Equal(3, variable.getNumeroConjuntos())
         Dim triangulos As New List(Of Double())
