@@ -155,11 +155,11 @@ Public Class Reglas
         Try
             Dim antecedentes() As String
             Dim consecuentes() As String
-            Dim fil, col, cont_ant, cont_consec, cont_rule, cont_total_cols As Short
+            Dim fil, col, cont_ant, cont_consec, cont_rule, cont_guardadas As Short
             cont_ant = 0
             cont_consec = 0
             cont_rule = 1
-            cont_total_cols = 0
+            cont_guardadas = 0
             For fil = 1 To Val(AxMSHFlexGrid1.Rows) - 1
                 ' Step 2 from column 2 visits only label columns, since IF, AND and THEN sit at
                 ' odd columns. With 2 inputs and 1 output, columns 2 and 4 are antecedents and
@@ -179,11 +179,11 @@ Public Class Reglas
                 cont_rule = 1
                 cont_ant = 0
                 cont_consec = 0
-                ' Rows whose first consequent is empty are skipped. cont_total_cols counts only
+                ' Rows whose first consequent is empty are skipped. cont_guardadas counts only
                 ' saved rows, so rules are passed with consecutive indices starting at 0.
                 If consecuentes(0) <> "" Then
-                    guardar_rules(cont_total_cols, antecedentes, consecuentes)
-                    cont_total_cols += 1
+                    guardar_rules(cont_guardadas, antecedentes, consecuentes)
+                    cont_guardadas += 1
                 End If
                 ' Clearing the arrays makes ReDim Preserve start fresh for the next row.
                 antecedentes = Nothing

@@ -55,11 +55,11 @@ Public Class concrecion
         Dim finalpert(,) As Double
         Dim i, ii, j, k, x, p As Short
         Dim m_ent() As Double
-        Dim m_8(,,) As String
+        Dim m_pert(,,) As String
         Try
             ii = 0
             ReDim vals(input - 1)
-            ReDim m_8(input - 1, 2, 2)
+            ReDim m_pert(input - 1, 2, 2)
             ListBox1.Items.Clear()
             Label4.Text = ""
             CheckBox1.Enabled = False
@@ -80,10 +80,10 @@ Public Class concrecion
                 busca_per(i + 1, m_ent(i), pertenencias)
                 For j = 0 To pertenencias.GetLength(0) - 1
                     For k = 0 To pertenencias.GetLength(1) - 1
-                        ' Swaps the first two indexes of pertenencias. Within m_8, the last index
+                        ' Swaps the first two indexes of pertenencias. Within m_pert, the last index
                         ' 0 holds a set name and index 1 its membership. At most 3 sets per input
                         ' fit, and more raise an index error.
-                        m_8(i, k, j) = pertenencias(j, k)
+                        m_pert(i, k, j) = pertenencias(j, k)
                     Next
                 Next
 
@@ -92,19 +92,19 @@ Public Class concrecion
             x = 0
             u = 0
             'Ciclo que almacena todas las combinaciones posibles de las reglas activadas y obtiene min de las pert obtenidas
-            For k = 0 To m_8.GetLength(1) - 1
+            For k = 0 To m_pert.GetLength(1) - 1
                 ' StrComp treats Nothing as an empty string, so unset slots are skipped.
-                If StrComp(m_8(0, k, 0), Nothing) <> 0 Then
-                    sa1 = m_8(0, k, 0)
+                If StrComp(m_pert(0, k, 0), Nothing) <> 0 Then
+                    sa1 = m_pert(0, k, 0)
                     ReDim Preserve activadas(input - 1)
                     activadas(x) = sa1
                     ReDim Preserve vals(input - 1)
-                    vals(x) = Val(m_8(0, k, 1))
-                    For p = 0 To m_8.GetLength(1) - 1
-                        If StrComp(m_8(1, p, 0), Nothing) <> 0 Then
-                            sa2 = m_8(1, p, 0)
+                    vals(x) = Val(m_pert(0, k, 1))
+                    For p = 0 To m_pert.GetLength(1) - 1
+                        If StrComp(m_pert(1, p, 0), Nothing) <> 0 Then
+                            sa2 = m_pert(1, p, 0)
                             activadas(x + 1) = sa2
-                            vals(x + 1) = Val(m_8(1, p, 1))
+                            vals(x + 1) = Val(m_pert(1, p, 1))
                             ListBox2.Items.Add("[(" & sa1 & ")(" & sa2 & ")]-[(" & vals(x) & ")(" & vals(x + 1) & ")]")
                             Call act_rules(activadas, a, activadas01)
                             'Encuentra el mínimo

@@ -187,16 +187,16 @@ Module main
                             ' Sorting makes the comparison ignore the order of antecedents.
                             Array.Sort(antecedent1)
                             Array.Sort(antecedent2)
-                            ' diferent stays True when every compared position matches. So True
-                            ' marks the rule as having the same antecedents as rule j.
-                            Dim diferent As Boolean = True
+                            ' iguales stays True when every compared position matches, that is,
+                            ' when the rule has the same antecedents as rule j.
+                            Dim iguales As Boolean = True
                             For a As Int16 = 1 To CType(antecedent1.Length - 1, Int16)
                                 If StrComp(antecedent1(a), antecedent2(a)) <> 0 Then
-                                    diferent = False
+                                    iguales = False
                                     Exit For
                                 End If
                             Next
-                            If diferent Then
+                            If iguales Then
                                 Dim regla As String
                                 Dim a As Int16
                                 regla = "IF  "
