@@ -232,14 +232,14 @@ nada:
     End Sub
 
     ''' <summary>
-    ''' Key code 127 or Delete clears the current cell and code 8 removes its last character; other
-    ''' keys are ignored.
+    ''' Key code 127 or Delete clears the current cell and Backspace removes its last character;
+    ''' other keys are ignored.
     ''' </summary>
     Private Sub AxMSHFlexGrid1_KeyUpEvent(ByVal sender As Object, ByVal e As AxMSHierarchicalFlexGridLib.DMSHFlexGridEvents_KeyUpEvent) Handles AxMSHFlexGrid1.KeyUpEvent
         Select Case e.keyCode
             Case 127, Keys.Delete
                 AxMSHFlexGrid1.Text = ""
-            Case 8
+            Case Keys.Back
                 If Len(AxMSHFlexGrid1.Text) > 0 Then
                     AxMSHFlexGrid1.Text = Strings.Left(AxMSHFlexGrid1.Text, Len(AxMSHFlexGrid1.Text) - 1)
                 End If

@@ -1,8 +1,4 @@
 Public Class concrecion
-    ' Key codes that VB6 named and VB.NET does not.
-    Private Const vbKeyBack As Integer = Keys.Back
-    Private Const vbKeyUp As Integer = Keys.Up
-    Private Const vbKeyDown As Integer = Keys.Down
 
     Private Sub AxMSHFlexGrid1_KeyPressEvent(ByVal sender As Object, ByVal e As AxMSHierarchicalFlexGridLib.DMSHFlexGridEvents_KeyPressEvent) Handles AxMSHFlexGrid1.KeyPressEvent
         ' Only printable ASCII keys are appended to the current cell.
@@ -15,11 +11,11 @@ Public Class concrecion
         Select Case e.keyCode
             Case 127, Keys.Delete
                 AxMSHFlexGrid1.Text = ""
-            Case vbKeyBack
+            Case Keys.Back
                 ' A backspace in an empty cell leaves it unchanged.
                 If Len(AxMSHFlexGrid1.Text) > 0 Then AxMSHFlexGrid1.Text = Strings.Left(AxMSHFlexGrid1.Text, Len(AxMSHFlexGrid1.Text) - 1)
-            Case vbKeyUp
-            Case vbKeyDown
+            Case Keys.Up
+            Case Keys.Down
         End Select
     End Sub
 
