@@ -102,9 +102,9 @@ Public Class Reglas
         ' Puts the label in the first empty cell in row-major order. IF, AND and THEN are
         ' prefilled, so only label slots are empty. Both trees share this search, so the click
         ' order decides whether a label becomes an antecedent or a consequent.
-        For x = 1 To Val(AxMSHFlexGrid1.Rows) - 1
+        For x = 1 To AxMSHFlexGrid1.Rows - 1
 
-            For z = 1 To Val(AxMSHFlexGrid1.Cols(0)) - 1
+            For z = 1 To AxMSHFlexGrid1.Cols(0) - 1
                 If AxMSHFlexGrid1.TextMatrix(x, z) = "" Then
                     AxMSHFlexGrid1.TextMatrix(x, z) = nodo.Text
                     fila = x
@@ -129,9 +129,9 @@ Public Class Reglas
             MsgBox("La etiqueta no es valida en la base de reglas")
             Exit Sub
         End If
-        For x = 1 To Val(AxMSHFlexGrid1.Rows) - 1
+        For x = 1 To AxMSHFlexGrid1.Rows - 1
 
-            For z = 1 To Val(AxMSHFlexGrid1.Cols(0)) - 1
+            For z = 1 To AxMSHFlexGrid1.Cols(0) - 1
                 If AxMSHFlexGrid1.TextMatrix(x, z) = "" Then
                     AxMSHFlexGrid1.TextMatrix(x, z) = nodo.Text
                     fila = x
@@ -160,11 +160,11 @@ Public Class Reglas
             cont_consec = 0
             cont_rule = 1
             cont_guardadas = 0
-            For fil = 1 To Val(AxMSHFlexGrid1.Rows) - 1
+            For fil = 1 To AxMSHFlexGrid1.Rows - 1
                 ' Step 2 from column 2 visits only label columns, since IF, AND and THEN sit at
                 ' odd columns. With 2 inputs and 1 output, columns 2 and 4 are antecedents and
                 ' column 6 is the consequent.
-                For col = 2 To Val(AxMSHFlexGrid1.Cols(0)) - 1 Step 2
+                For col = 2 To AxMSHFlexGrid1.Cols(0) - 1 Step 2
                     If cont_rule <= input Then
                         ReDim Preserve antecedentes(cont_ant)
                         antecedentes(cont_ant) = AxMSHFlexGrid1.TextMatrix(fil, col)

@@ -64,19 +64,19 @@ Module main
         ' slot 0 stays empty.
         ReDim Preserve cent(vinput(ind, 4))
         'Recorre vector con los conjuntos de cada variable de entrada
-        For cont As Int16 = 1 To CType(vinput(ind, 4), Int16)
+        For cont As Int16 = 1 To vinput(ind, 4)
             'Agrega a lita los conjuntos de cada variable de entrada
             cent(cont) = obj(ind, cont).nombre
-            cent(cont) = cent(cont) & " (" & CType(obj(ind, cont).a, String) & ","
-            cent(cont) = cent(cont) & CType(obj(ind, cont).b, String) & ","
-            cent(cont) = cent(cont) & CType(obj(ind, cont).c, String) & ")"
+            cent(cont) = cent(cont) & " (" & obj(ind, cont).a & ","
+            cent(cont) = cent(cont) & obj(ind, cont).b & ","
+            cent(cont) = cent(cont) & obj(ind, cont).c & ")"
         Next
-        ReDim Preserve csal(CType(voutput(1, 4), Int16))
-        For cont As Int16 = 1 To CType(voutput(1, 4), Int16)
+        ReDim Preserve csal(voutput(1, 4))
+        For cont As Int16 = 1 To voutput(1, 4)
             csal(cont) = obj2(1, cont).nombre
-            csal(cont) = csal(cont) & " (" & CType(obj2(1, cont).a, String) & ","
-            csal(cont) = csal(cont) & CType(obj2(1, cont).b, String) & ","
-            csal(cont) = csal(cont) & CType(obj2(1, cont).c, String) & ")"
+            csal(cont) = csal(cont) & " (" & obj2(1, cont).a & ","
+            csal(cont) = csal(cont) & obj2(1, cont).b & ","
+            csal(cont) = csal(cont) & obj2(1, cont).c & ")"
         Next
     End Function
 #End Region
@@ -144,13 +144,13 @@ Module main
         Dim regla As String
         Dim n As Integer = 0
         ' Only the sets of output variable 1 are checked.
-        For var As Int16 = 1 To CType(voutput(1, 4), Int16)
+        For var As Int16 = 1 To voutput(1, 4)
             Dim consec As String = obj2(1, var).nombre
-            For index As Int16 = 0 To CType(rules.Length - 1, Int16)
+            For index As Int16 = 0 To rules.Length - 1
                 If rules(index).estado = 1 Then
                     If StrComp(consec, rules(index).consecuentes(0)) = 0 Then
                         regla = "IF "
-                        For ant As Int16 = 0 To CType(rules(index).antecedentes.Length - 1, Int16)
+                        For ant As Int16 = 0 To rules(index).antecedentes.Length - 1
                             regla = regla & rules(index).antecedentes(ant)
                             If ant <> rules(index).antecedentes.Length - 1 Then regla = regla & " AND "
                         Next
@@ -161,7 +161,7 @@ Module main
                         If repetidor(consec) > 1 Then
                             ReDim Preserve rc(1, n)
                             rc(0, n) = regla
-                            rc(1, n) = CType(index, String)
+                            rc(1, n) = index
                             n = n + 1
                             bcontracons = True
                         End If
@@ -175,11 +175,11 @@ Module main
         Dim antecedent1() As String
         Dim antecedent2() As String
         Dim var As Int16 = 0
-        For i As Int16 = 0 To CType(rules.Length - 1, Int16)
+        For i As Int16 = 0 To rules.Length - 1
             If rules(i).estado = 1 Then
                 ReDim antecedent1(rules(i).antecedentes.Length - 1)
                 Array.Copy(rules(i).antecedentes, antecedent1, rules(i).antecedentes.Length)
-                For j As Int16 = 0 To CType(rules.Length - 1, Int16)
+                For j As Int16 = 0 To rules.Length - 1
                     If rules(j).estado = 1 Then
                         If Not i = j Then
                             ReDim antecedent2(rules(j).antecedentes.Length - 1)
@@ -190,7 +190,7 @@ Module main
                             ' iguales stays True when every compared position matches, that is,
                             ' when the rule has the same antecedents as rule j.
                             Dim iguales As Boolean = True
-                            For a As Int16 = 1 To CType(antecedent1.Length - 1, Int16)
+                            For a As Int16 = 1 To antecedent1.Length - 1
                                 If StrComp(antecedent1(a), antecedent2(a)) <> 0 Then
                                     iguales = False
                                     Exit For
@@ -200,7 +200,7 @@ Module main
                                 Dim regla As String
                                 Dim a As Int16
                                 regla = "IF  "
-                                For a = 0 To CType(rules(i).antecedentes.Length - 1, Int16)
+                                For a = 0 To rules(i).antecedentes.Length - 1
                                     regla = regla & rules(i).antecedentes(a)
                                     If a <> rules(i).antecedentes.Length - 1 Then regla = regla & " AND "
                                 Next
@@ -209,8 +209,8 @@ Module main
                                 ' it can appear several times.
                                 ReDim Preserve rc(1, var)
                                 rc(0, var) = regla
-                                rc(1, var) = CType(i, String)
-                                var = CType(var + 1, Int16)
+                                rc(1, var) = i
+                                var = var + 1
                                 bcontraant = True
                             End If
                         End If
@@ -224,10 +224,10 @@ Module main
     ''' Counts the active rules whose consequent equals ref. Returns 0 when there are none.
     ''' </summary>
     Public Function repetidor(ByVal ref As String) As Int16
-        For i As Int16 = 0 To CType(rules.Length - 1, Int16)
+        For i As Int16 = 0 To rules.Length - 1
             If rules(i).estado = 1 Then
                 If StrComp(ref, rules(i).consecuentes(0)) = 0 Then
-                    repetidor = CType(repetidor + 1, Int16)
+                    repetidor = repetidor + 1
                 End If
             End If
         Next
@@ -270,7 +270,7 @@ Module main
             file.WriteLine(nombsal(i))
         Next
         For i = 1 To input
-            For j = 1 To CType(vinput(i, 4), Int32)
+            For j = 1 To vinput(i, 4)
                 file.WriteLine(obj(i, j).nombre)
                 file.WriteLine(obj(i, j).a)
                 file.WriteLine(obj(i, j).b)
@@ -278,17 +278,17 @@ Module main
             Next
         Next
         For i = 1 To output
-            For j = 1 To CType(voutput(i, 4), Int32)
+            For j = 1 To voutput(i, 4)
                 file.WriteLine(obj2(i, j).nombre)
                 file.WriteLine(obj2(i, j).a)
                 file.WriteLine(obj2(i, j).b)
                 file.WriteLine(obj2(i, j).c)
             Next
         Next
-        For i = 0 To CType(rules.Length - 1, Int32)
+        For i = 0 To rules.Length - 1
             ' The last antecedent slot is not written. abrir_sistema reads exactly input lines per
             ' rule, then the consequent, then the state.
-            For j = 0 To CType(rules(i).antecedentes.Length - 2, Int32)
+            For j = 0 To rules(i).antecedentes.Length - 2
                 file.WriteLine(rules(i).antecedentes(j))
             Next
             file.WriteLine(rules(i).consecuentes(0))
@@ -307,8 +307,8 @@ Module main
         namec = file.ReadLine
         ' Numbers are converted with the current culture, the same way guardar_sistema wrote them,
         ' so the file reads back correctly under the same regional settings.
-        input = CType(file.ReadLine, Int16)
-        output = CType(file.ReadLine, Int16)
+        input = file.ReadLine
+        output = file.ReadLine
         ReDim vinput(input, 4)
         ReDim nombent(input)
         For i As Int32 = 1 To input
@@ -329,7 +329,7 @@ Module main
         Next
         ReDim obj(input, 9)
         For i As Int32 = 1 To input
-            For j = 1 To CType(vinput(i, 4), Int32)
+            For j = 1 To vinput(i, 4)
                 obj(i, j) = New conjent
                 obj(i, j).nombre = file.ReadLine
                 obj(i, j).a = file.ReadLine
@@ -339,7 +339,7 @@ Module main
         Next
         ReDim obj2(output, 9)
         For i As Int32 = 1 To output
-            For j = 1 To CType(voutput(i, 4), Int32)
+            For j = 1 To voutput(i, 4)
                 obj2(i, j) = New conjsal
                 obj2(i, j).nombre = file.ReadLine
                 obj2(i, j).a = file.ReadLine
@@ -351,7 +351,7 @@ Module main
         ' give 12 rules. It must match the number of rule blocks written by guardar_sistema.
         regre = 1
         For i As Int32 = 1 To input
-            regre = CType(regre * vinput(i, 4), Int32)
+            regre = regre * vinput(i, 4)
         Next
         ReDim Preserve rules(regre - 1)
         For l As Int32 = 0 To regre - 1
@@ -365,7 +365,7 @@ Module main
             ReDim Preserve rules(i).consecuentes(0)
             rules(i).consecuentes(0) = file.ReadLine
             ' 1 marks an active rule, 0 a disabled one.
-            rules(i).estado = CType(file.ReadLine(), Int16)
+            rules(i).estado = file.ReadLine()
             rules(i).g_ant(ant)
         Next
         file.Close()
@@ -382,12 +382,12 @@ Module main
         ' Any exception ends the listing and leaves rg with the rules built up to that point.
         Try
             cont = 0
-            For i = 0 To CType(rules.Length - 1, Int16)
+            For i = 0 To rules.Length - 1
                 If rules(i).estado = 1 Then
                     regla = "IF  "
                     ' Stops before the last antecedent slot, as guardar_sistema does. "AND" is
                     ' only put between antecedents.
-                    For j = 0 To CType(rules(i).antecedentes.Length - 2, Int16)
+                    For j = 0 To rules(i).antecedentes.Length - 2
                         regla = regla & rules(i).antecedentes(j)
                         If Not j = rules(i).antecedentes.Length - 2 Then
                             regla = regla & "  AND  "
@@ -396,7 +396,7 @@ Module main
                     regla = regla + ("  THEN  " & rules(i).consecuentes(0))
                     ReDim Preserve rg(cont)
                     rg(cont) = regla
-                    cont = CType(cont + 1, Int16)
+                    cont = cont + 1
                 End If
             Next
         Catch e As Exception
@@ -414,21 +414,21 @@ Module main
         ' Row 0 holds the variable index, row 1 the set name, row 2 the degree as text.
         Dim matriz(,) As String
         'Busca Valores Pertenencia para cada una de las variables de la entrada
-        For i As Int16 = 1 To CType(vinput(f, 4), Int16)
+        For i As Int16 = 1 To vinput(f, 4)
             ReDim Preserve matriz(2, cont)
-            matriz(0, cont) = CType(f, String)
+            matriz(0, cont) = f
             ' buscaconjunto returns Nothing outside [a, c]; StrComp treats that as an empty
             ' string. Only sets containing the input are kept.
-            If StrComp(buscaconjunto(f, CType(i, Int16), v_inp), Nothing) <> 0 Then
-                matriz(1, cont) = buscaconjunto(f, CType(i, Int16), v_inp)
-                cont = CType(cont + 1, Int16)
+            If StrComp(buscaconjunto(f, i, v_inp), Nothing) <> 0 Then
+                matriz(1, cont) = buscaconjunto(f, i, v_inp)
+                cont = cont + 1
             End If
         Next
-        For i As Int16 = 0 To CType(cont - 1, Int16)
-            For j As Int16 = 1 To CType(vinput(CType(Val(matriz(0, i)), Int16), 4), Int16)
-                If StrComp(matriz(1, i), obj(CType(Val(matriz(0, i)), Int16), CType(j, Int16)).nombre) = 0 Then
-                    m = obj(CType(Val(matriz(0, i)), Int16), CType(j, Int16)).c
-                    ind2 = CType(vinput(CType(Val(matriz(0, i)), Int16), 4), Int16)
+        For i As Int16 = 0 To cont - 1
+            For j As Int16 = 1 To vinput(Val(matriz(0, i)), 4)
+                If StrComp(matriz(1, i), obj(Val(matriz(0, i)), j).nombre) = 0 Then
+                    m = obj(Val(matriz(0, i)), j).c
+                    ind2 = vinput(Val(matriz(0, i)), 4)
                     ' j is the last set of the variable and the input equals its right end.
                     ' calc_pert would give 0 there, so the top of the range is given full
                     ' membership instead.
@@ -436,13 +436,13 @@ Module main
                         matriz(2, i) = "1"
                     Else
                         ' Str adds a leading space to non-negative values.
-                        matriz(2, i) = Str(calc_pert(v_inp, obj(CType(Val(matriz(0, i)), Int16), CType(j, Int16)).a, obj(CType(Val(matriz(0, i)), Int16), CType(j, Int16)).b, obj(CType(Val(matriz(0, i)), Int16), CType(j, Int16)).c))
+                        matriz(2, i) = Str(calc_pert(v_inp, obj(Val(matriz(0, i)), j).a, obj(Val(matriz(0, i)), j).b, obj(Val(matriz(0, i)), j).c))
                     End If
                 End If
             Next
         Next
 
-        For i As Int16 = 0 To CType(cont - 1, Int16)
+        For i As Int16 = 0 To cont - 1
             If Not StrComp(matriz(2, i), Nothing) = 0 Then
                 ReDim Preserve v(1, i)
                 v(0, i) = matriz(1, i)
@@ -468,19 +468,19 @@ Module main
         ' Triangle membership: 0 outside [a, c], rising to 1 at b. Expects a < b < c so neither
         ' denominator is zero. Example: a=0, b=5, c=10, x=2.5 gives temp1=0.5 and temp2=1.5, so
         ' the result is 0.5.
-        calc_pert = CType(max(0, min(temp1, 1, temp2)), Double)
+        calc_pert = max(0, min(temp1, 1, temp2))
     End Function
 #End Region
 
 #Region " Inferencia Consecuentes "
     Public Function act_rules(ByVal g() As String, ByRef actrule() As String, ByRef names_conc() As String) As Boolean
         Dim existe As Int16 = 0
-        For i As Int16 = 0 To CType(rules.Length - 1, Int16)
+        For i As Int16 = 0 To rules.Length - 1
             existe = 0
             If rules(i).estado = 1 Then
-                For j As Int16 = 0 To CType(g.Length - 1, Int16)
+                For j As Int16 = 0 To g.Length - 1
                     If StrComp(g(j), rules(i).antecedentes(j)) = 0 Then
-                        existe = CType(existe + 1, Int16)
+                        existe = existe + 1
                     End If
                 Next
             End If
@@ -494,7 +494,7 @@ Module main
                 ReDim Preserve actrule(u)
                 actrule(u) = search_rule(i)
                 names_conc(u) = rules(i).consecuentes(0)
-                u = CType(u + 1, Int16)
+                u = u + 1
             End If
         Next
     End Function
@@ -503,7 +503,7 @@ Module main
         ' Returns Nothing for a disabled rule.
         If rules(i).estado = 1 Then
             search_rule = "IF  "
-            For j As Int16 = 0 To CType(rules(i).antecedentes.Length - 2, Int16)
+            For j As Int16 = 0 To rules(i).antecedentes.Length - 2
                 search_rule = search_rule & rules(i).antecedentes(j)
                 If Not j = rules(i).antecedentes.Length - 2 Then
                     search_rule = search_rule & "  AND  "
@@ -516,8 +516,8 @@ Module main
 
 #Region " Salidas Arreglo "
     Public Function generar_pert(ByVal t As Integer, ByVal a As Double, ByVal b As Double, ByVal c As Double)
-        Dim ind As Int32 = CType(a, Int32)
-        Dim fin As Int32 = CType(c, Int32)
+        Dim ind As Int32 = a
+        Dim fin As Int32 = c
         Dim i As Int32
         ' Samples only whole values from a to c, stepping by the output variable's third column
         ' rounded to a whole step of at least 1. Column i - rankmin of s_pert holds the value i.
@@ -537,8 +537,8 @@ Module main
         rankmin = voutput(1, 1)
         universo = rankmax - rankmin
         ' One row per set of output variable 1 and one column per whole value of its range.
-        ReDim s_pert(CType(voutput(1, 4) - 1, Int32), CType(universo, Int32))
-        For i As Int16 = 1 To CType(voutput(1, 4), Int16)
+        ReDim s_pert(voutput(1, 4) - 1, universo)
+        For i As Int16 = 1 To voutput(1, 4)
             Dim a As Double = obj2(1, i).a
             Dim b As Double = obj2(1, i).b
             Dim c As Double = obj2(1, i).c
