@@ -92,7 +92,7 @@ Public Class Reglas
     ''' compares against the form's own Parent, which is Nothing for a top-level form.
     ''' </summary>
     Private Sub TreeView1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TreeView1.DoubleClick
-        Dim x, z, fila, colum As Integer
+        Dim x, z As Integer
         Dim nodo As Windows.Forms.TreeNode
         nodo = TreeView1.SelectedNode
         If nodo.Parent Is Parent Then
@@ -107,8 +107,6 @@ Public Class Reglas
             For z = 1 To AxMSHFlexGrid1.Cols(0) - 1
                 If AxMSHFlexGrid1.TextMatrix(x, z) = "" Then
                     AxMSHFlexGrid1.TextMatrix(x, z) = nodo.Text
-                    fila = x
-                    colum = z
                     Exit Sub
                 End If
             Next z
@@ -122,7 +120,7 @@ Public Class Reglas
     ''' not necessarily after THEN.
     ''' </summary>
     Private Sub TreeView2_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TreeView2.DoubleClick
-        Dim x, z, fila, colum As Integer
+        Dim x, z As Integer
         Dim nodo As Windows.Forms.TreeNode
         nodo = TreeView2.SelectedNode
         If nodo.Parent Is Parent Then
@@ -134,8 +132,6 @@ Public Class Reglas
             For z = 1 To AxMSHFlexGrid1.Cols(0) - 1
                 If AxMSHFlexGrid1.TextMatrix(x, z) = "" Then
                     AxMSHFlexGrid1.TextMatrix(x, z) = nodo.Text
-                    fila = x
-                    colum = z
                     Exit Sub
                 End If
             Next z

@@ -27,7 +27,7 @@ Public Class concrecion
         AxMSHFlexGrid1.TextMatrix(0, 2) = "Rango (Min - Max)"
         AxMSHFlexGrid1.TextMatrix(0, 3) = "Valor"
         AxMSHFlexGrid1.ColWidth(2, 0) = 1500
-        For i As Short = 1 To input Step 1
+        For i As Short = 1 To input
             AxMSHFlexGrid1.TextMatrix(i, 0) = CStr(i)
             AxMSHFlexGrid1.TextMatrix(i, 1) = nombent(i)
             AxMSHFlexGrid1.TextMatrix(i, 2) = "( " & vinput(i, 1) & " -- " & vinput(i, 2) & " )"
@@ -47,7 +47,6 @@ Public Class concrecion
         Dim val01() As Double
         Dim PC, rnum, PC2, PC1 As Double
         Dim r As Double()
-        Dim m As Double
         Dim finalpert(,) As Double
         Dim i, ii, j, k, x, p As Short
         Dim m_ent() As Double
@@ -130,7 +129,6 @@ Public Class concrecion
                 If StrComp(a(k), Nothing) <> 0 Then ListBox1.Items.Add(a(k) & " [Minimo = " & r(k) & "]")
             Next
             CheckBox1.Enabled = True
-            m = 0
             Call generar_salida(a.Length - 1)
 
             'para todas las variables = A.Length-1 | para todos los conjuntos de todas las variables presentes en las reglas = activadas01.Length-1
@@ -141,8 +139,7 @@ Public Class concrecion
                     If StrComp(activadas01(i), s_npert(k)) = 0 Then
                         For j = 0 To universo
                             ' Each output set is clipped at its rule's strength, r(i).
-                            m = cmin(s_pert(k, j), r(i))
-                            finalpert(i, j) = m
+                            finalpert(i, j) = cmin(s_pert(k, j), r(i))
                         Next
                     End If
                 Next

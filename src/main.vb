@@ -301,7 +301,6 @@ Module main
     Public Function abrir_sistema(ByVal ruta As String) As Boolean
         Dim ant() As String
         Dim j As Int32
-        Dim k As Int32
         Dim regre As Int32
         Dim file As New StreamReader(ruta)
         namec = file.ReadLine
@@ -409,7 +408,6 @@ Module main
     Public Function busca_per(ByVal f As Int16, ByVal v_inp As Double, ByRef v(,) As String)
         Dim m As Double
         Dim ind2 As Int16
-        Dim ind3 As Int16
         Dim cont As Int16 = 0
         ' Row 0 holds the variable index, row 1 the set name, row 2 the degree as text.
         Dim matriz(,) As String
@@ -432,7 +430,7 @@ Module main
                     ' j is the last set of the variable and the input equals its right end.
                     ' calc_pert would give 0 there, so the top of the range is given full
                     ' membership instead.
-                    If v_inp = m And j - 1 = ind2 - 1 Then
+                    If v_inp = m And j = ind2 Then
                         matriz(2, i) = "1"
                     Else
                         ' Str adds a leading space to non-negative values.
@@ -516,12 +514,10 @@ Module main
 
 #Region " Salidas Arreglo "
     Public Function generar_pert(ByVal t As Integer, ByVal a As Double, ByVal b As Double, ByVal c As Double)
-        Dim ind As Int32 = a
-        Dim fin As Int32 = c
         Dim i As Int32
         ' Samples only whole values from a to c, stepping by the output variable's third column
         ' rounded to a whole step of at least 1. Column i - rankmin of s_pert holds the value i.
-        For i = ind To fin Step Math.Max(CType(voutput(1, 3), Int32), 1)
+        For i = a To c Step Math.Max(CType(voutput(1, 3), Int32), 1)
             ' Same rule as in busca_per: at rankmax the last output set is forced to 1, because
             ' calc_pert returns 0 at c.
             If i = c And c = rankmax And t = voutput(1, 4) - 1 Then
